@@ -1,0 +1,22 @@
+using HarmonyLib;
+using UnityEngine;
+using Player;
+
+namespace DownInFront
+{
+    [HarmonyPatch(typeof(Dam_PlayerDamageLimb), nameof(Dam_PlayerDamageLimb.BulletDamage))]
+    internal static class Patch_DownInFront
+    {
+        public static bool Prefix(PlayerAgent __instance)
+        {
+            bool flag = Input.GetKey(KeyCode.LeftControl);
+            if (flag)
+            {
+                // Returning false makes Harmony skip BulletDamage entirely while left Control is
+                // held.
+                return false;
+            }
+            return true;
+        }
+    }
+}
