@@ -3,15 +3,7 @@ Partial Public Class frmGame
     Inherits System.Windows.Forms.Form
 
     'Incrament Variables'
-    Dim MessageNeg1, Message0, Message1, Message1L, Message1R, Message1RI, _
-    Message2, Message2L, Message2R, Message2R2, Message2R3, _
-    Message3, Message3L, Message3L2, Message3LI, Message3R, Message3RW, _
-    Message4I, Message4L, Message4LI, Message4LMap, _
-    Message5L, Message5L2, _
-    Message6, _
-    Message6LW, _
-    MessageWIN, _
-    MessageX1, MessageX2, MessageX3, MessageX4 As String
+    Dim MessageNeg1 As String
 
     'Back Button:'
     Private Sub btnBack_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
