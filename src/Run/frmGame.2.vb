@@ -135,13 +135,13 @@ Partial Public Class frmGame
         frmHelp.BringToFront()
     End Sub
 
-    Private Sub btnControls_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnControls_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnControls.MouseEnter
         btnControls.BackColor = Color.White
         btnControls.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub btnControls_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnControls_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnControls.MouseLeave
         btnControls.BackColor = Color.Black
         btnControls.ForeColor = Color.White
 
@@ -151,7 +151,7 @@ Partial Public Class frmGame
     ''' Slides frmControls up by 8 pixels each pass. It stops only when its Top exactly equals the
     ''' top of the primary screen.
     ''' </summary>
-    Private Sub btnControls_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnControls_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnControls.Click
         frmControls.Show()
         frmControls.BringToFront()
 
@@ -271,22 +271,22 @@ Partial Public Class frmGame
         Me.Visible = False
     End Sub
 
-    Private Sub btnSend_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSend_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSend.MouseEnter
         btnSend.BackColor = Color.White
         btnSend.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnSend_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSend_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSend.MouseLeave
         btnSend.BackColor = Color.Black
         btnSend.ForeColor = Color.White
     End Sub
 
-    Private Sub btnContinue_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnContinue_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnContinue.MouseEnter
         btnContinue.BackColor = Color.White
         btnContinue.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnContinue_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnContinue_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnContinue.MouseLeave
         btnContinue.BackColor = Color.Black
         btnContinue.ForeColor = Color.White
     End Sub
@@ -295,7 +295,7 @@ Partial Public Class frmGame
     ''' Puts the game back to its starting state: room 0, the opening message, no items, all block
     ''' flags cleared, and Send enabled again. The item selection flags are not reset.
     ''' </summary>
-    Private Sub btnContinue_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnContinue_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnContinue.Click
         inroom = 0
 
         lblGame.Text = Message0
@@ -335,7 +335,7 @@ Partial Public Class frmGame
     ''' Item selection: exactly one selected flag is set True and only that item's label turns red.
     ''' The info panel reads these flags to decide which description to show.
     ''' </summary>
-    Private Sub lblBook_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblBook_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBook.Click
         Bookselected = True
         Rodselected = False
         Orbselected = False
@@ -354,7 +354,7 @@ Partial Public Class frmGame
         lblBanana.ForeColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub lblRod_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblRod_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblRod.Click
         Bookselected = False
         Rodselected = True
         Orbselected = False
@@ -373,7 +373,7 @@ Partial Public Class frmGame
         lblBanana.ForeColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub lblOrb_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblOrb_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblOrb.Click
         Bookselected = False
         Rodselected = False
         Orbselected = True
@@ -392,7 +392,7 @@ Partial Public Class frmGame
         lblBanana.ForeColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub lblSword_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblSword_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSword.Click
         Bookselected = False
         Rodselected = False
         Orbselected = False
@@ -411,7 +411,7 @@ Partial Public Class frmGame
         lblBanana.ForeColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub lblMap_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblMap_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblMap.Click
         Bookselected = False
         Rodselected = False
         Orbselected = False
@@ -430,7 +430,7 @@ Partial Public Class frmGame
         lblBanana.ForeColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub lblWarp_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblWarp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblWarp.Click
         Bookselected = False
         Rodselected = False
         Orbselected = False
@@ -449,7 +449,7 @@ Partial Public Class frmGame
         lblBanana.ForeColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub lblPickle_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblPickle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblPickle.Click
         Bookselected = False
         Rodselected = False
         Orbselected = False
@@ -468,7 +468,7 @@ Partial Public Class frmGame
         lblBanana.ForeColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub lblBanana_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblBanana_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBanana.Click
         Bookselected = False
         Rodselected = False
         Orbselected = False
@@ -491,12 +491,12 @@ Partial Public Class frmGame
     ''' The arrow buttons use WhiteSmoke rather than White, and their Leave handlers restore that
     ''' same colour.
     ''' </summary>
-    Private Sub btnLeft_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnLeft_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLeft.MouseEnter
         btnLeft.BackColor = Color.WhiteSmoke
         btnLeft.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnLeft_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnLeft_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLeft.MouseLeave
         btnLeft.BackColor = Color.Black
         btnLeft.ForeColor = Color.WhiteSmoke
     End Sub
@@ -505,17 +505,17 @@ Partial Public Class frmGame
     ''' Only fills in the move command and moves focus to Send. Nothing is sent until Send is
     ''' pressed.
     ''' </summary>
-    Private Sub btnLeft_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnLeft_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLeft.Click
         txtCommand.Text = "move: left"
         btnSend.Focus()
     End Sub
 
-    Private Sub btnUp_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUp_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUp.MouseEnter
         btnUp.BackColor = Color.WhiteSmoke
         btnUp.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnUp_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUp_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUp.MouseLeave
         btnUp.BackColor = Color.Black
         btnUp.ForeColor = Color.WhiteSmoke
     End Sub
@@ -524,17 +524,17 @@ Partial Public Class frmGame
     ''' Same as the left button. The text must match the form the send handler expects, "move: "
     ''' followed by a direction.
     ''' </summary>
-    Private Sub btnUp_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUp.Click
         txtCommand.Text = "move: up"
         btnSend.Focus()
     End Sub
 
-    Private Sub btnRight_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnRight_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRight.MouseEnter
         btnRight.BackColor = Color.WhiteSmoke
         btnRight.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnRight_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnRight_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRight.MouseLeave
         btnRight.BackColor = Color.Black
         btnRight.ForeColor = Color.WhiteSmoke
     End Sub
@@ -542,7 +542,7 @@ Partial Public Class frmGame
     ''' <summary>
     ''' Fills in the move-right command and leaves sending to the Send button.
     ''' </summary>
-    Private Sub btnRight_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnRight_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRight.Click
         txtCommand.Text = "move: right"
         btnSend.Focus()
     End Sub

@@ -6,7 +6,7 @@ Partial Public Class frmGame
     Dim MessageNeg1 As String
 
     'Back Button:'
-    Private Sub btnBack_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBack_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseEnter
         ' Enter and Leave swap the two colours, so the button focused now shows light on dark
         ' inverted. Leave must restore the exact pair.
         With btnBack
@@ -14,7 +14,7 @@ Partial Public Class frmGame
             .ForeColor = Color.Black
         End With
     End Sub
-    Private Sub btnBack_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBack_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.MouseLeave
         With btnBack
             .BackColor = Color.Black
             .ForeColor = Color.WhiteSmoke
@@ -24,7 +24,7 @@ Partial Public Class frmGame
     ''' This only fills in the command and moves focus to btnSend. The move itself happens when that
     ''' button is used.
     ''' </summary>
-    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
         txtCommand.Text = "move: back"
         btnSend.Focus()
     End Sub
@@ -35,19 +35,19 @@ Partial Public Class frmGame
     End Sub
 
     'Save Button:'
-    Private Sub btnSave_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.MouseEnter
         With btnSave
             .BackColor = Color.White
             .ForeColor = Color.Black
         End With
     End Sub
-    Private Sub btnSave_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.MouseLeave
         With btnSave
             .BackColor = Color.Black
             .ForeColor = Color.White
         End With
     End Sub
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' The save file is plain text with one value per line, 25 lines in all, and this
         ' constructor replaces any earlier save. The path is relative, so the file lands in the
         ' current working directory.
@@ -93,19 +93,19 @@ Partial Public Class frmGame
     End Sub
 
     'Load Button:'
-    Private Sub btnLoad_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnLoad_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLoad.MouseEnter
         With btnLoad
             .BackColor = Color.White
             .ForeColor = Color.Black
         End With
     End Sub
-    Private Sub btnLoad_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnLoad_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLoad.MouseLeave
         With btnLoad
             .BackColor = Color.Black
             .ForeColor = Color.White
         End With
     End Sub
-    Private Sub btnLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoad.Click
         If IO.File.Exists("progress.txt") Then
             ' The reader opens the same relative path that btnSave_Click writes.
             Dim Restore As New IO.StreamReader("progress.txt")

@@ -2,7 +2,7 @@ Namespace Run
 Partial Public Class frmGame
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
         ' Numbered rooms -1 to 24 are tested through a conversion to Double. The lettered rooms
         ' reached by warp are tested as the strings "X1" to "X4" further down.
         If CType(inroom, Double) = 0 Then

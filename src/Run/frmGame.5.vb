@@ -11,7 +11,7 @@ Partial Public Class frmGame
     ''' screen. The loop stops only on an exact match, so the starting distance must be a multiple
     ''' of 8. For example, on a 1024-wide screen, Left goes from 0 to 776 in 97 steps.
     ''' </summary>
-    Private Sub btnMinimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMinimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinimize.Click
         Do
             Me.Left += 8
         Loop Until Me.Left = (Screen.PrimaryScreen.Bounds.Right - 248)
@@ -27,7 +27,7 @@ Partial Public Class frmGame
     ''' Slides the window back to the primary screen's left edge, 8 pixels at a time. Left must
     ''' already be a multiple of 8 away from that edge, or the exact-match exit is never reached.
     ''' </summary>
-    Private Sub btnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click
         Do
             Me.Left -= 8
         Loop Until Me.Left = Screen.PrimaryScreen.Bounds.Left
@@ -44,7 +44,7 @@ Partial Public Class frmGame
     ''' button, then the map itself. Each phase stops only when its tracked control's Top exactly
     ''' equals its target, so each start position must be a multiple of 16 away.
     ''' </summary>
-    Private Sub btnHideMap_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnHideMap_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHideMap.Click
         Do
             With picMapTop : .Top += 16 : End With
             With picC1 : .Top += 16 : End With
@@ -67,7 +67,7 @@ Partial Public Class frmGame
     ''' Lowers the info frame top first, then the sides and button, then the text. Each phase needs
     ''' its start Top to be a multiple of 16 away from 224, 232 and 280.
     ''' </summary>
-    Private Sub btnHideInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHideInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHideInfo.Click
         Do
             With picInfoCornerL : .Top += 16 : End With
             With picInfoCornerR : .Top += 16 : End With
