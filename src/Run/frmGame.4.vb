@@ -3,8 +3,10 @@ Partial Public Class frmGame
     Inherits System.Windows.Forms.Form
 
     Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
-        ' Numbered rooms -1 to 24 are tested through a conversion to Double. The lettered rooms
-        ' reached by warp are tested as the strings "X1" to "X4" further down.
+        ' Numbered rooms -1 to 24 are tested through a conversion to Double, only while inroom
+        ' holds a number. The lettered rooms reached by warp are tested as the strings "X1" to "X4"
+        ' further down.
+        If IsNumeric(inroom) Then
         If CType(inroom, Double) = 0 Then
             If txtCommand.Text = "move: up" Then
                 inroom = 2
@@ -843,6 +845,7 @@ Partial Public Class frmGame
             ' and room 17's left exit to room 16.
             hasfinished = True
         End If
+        End If
         If inroom = "X1" Then
             If txtCommand.Text = "move: up" Then
                 txtCommand.Text = "cannot move forward"
@@ -901,7 +904,9 @@ Partial Public Class frmGame
         End If
         ' Placement runs after all move handling, so the marker follows the room just entered.
         ' Rooms -1, 3, 8, 9, 13 and 14 are offset 3 pixels right. Rooms 4, 6 and 23 are offset 3
-        ' pixels down. Lettered rooms have no tile, so the marker does not move for them.
+        ' pixels down. Lettered rooms have no tile, so the marker does not move for them, and no
+        ' item lies there to grab or drop.
+        If IsNumeric(inroom) Then
         If CType(inroom, Double) = -1 Then
             picCurRoom.Left = picNeg1.Left + 3 : picCurRoom.Top = picNeg1.Top
         End If
@@ -1052,6 +1057,7 @@ Partial Public Class frmGame
                 lblOrb.Visible = False
                 hasOrb = False
             End If
+        End If
         End If
         ' Opens frmMap whether or not the map item is held. hasMap only controls btnMap.
         If txtCommand.Text = "\map" Then

@@ -169,4 +169,15 @@ Public Class GameTests
         Assert.Equal(0, Game.Left)
         Assert.True(Game.btnMinimize.Visible)
     End Sub
+
+    <Fact>
+    Public Sub LetteredRoomRefusesMovesAndWarpsOut()
+        Send(".warp", "\x1")
+        Assert.True(Game.lblPickle.Visible)
+        Send("move: up")
+        Assert.Equal("cannot move forward", Game.txtCommand.Text)
+        Send("\0")
+        AssertRoom(Game.pic0, "You are standing in the entrance")
+        Assert.Equal(Game.pic0.Location, Game.picCurRoom.Location)
+    End Sub
 End Class
