@@ -323,7 +323,7 @@ Partial Class frmGame
         Me.btnSend.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnSend.Location = New System.Drawing.Point(680, 400)
         Me.btnSend.Name = "btnSend"
-        Me.btnSend.Size = New System.Drawing.Size(80, 20)
+        Me.btnSend.Size = New System.Drawing.Size(80, 24)
         Me.btnSend.Text = "Send"
         '
         'btnContinue
@@ -331,7 +331,7 @@ Partial Class frmGame
         Me.btnContinue.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnContinue.Location = New System.Drawing.Point(680, 432)
         Me.btnContinue.Name = "btnContinue"
-        Me.btnContinue.Size = New System.Drawing.Size(80, 20)
+        Me.btnContinue.Size = New System.Drawing.Size(80, 24)
         Me.btnContinue.Text = "Continue"
         Me.btnContinue.Visible = False
         '
@@ -340,7 +340,7 @@ Partial Class frmGame
         Me.btnUp.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnUp.Location = New System.Drawing.Point(472, 432)
         Me.btnUp.Name = "btnUp"
-        Me.btnUp.Size = New System.Drawing.Size(80, 20)
+        Me.btnUp.Size = New System.Drawing.Size(80, 24)
         Me.btnUp.Text = "Up"
         '
         'btnLeft
@@ -348,7 +348,7 @@ Partial Class frmGame
         Me.btnLeft.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnLeft.Location = New System.Drawing.Point(384, 456)
         Me.btnLeft.Name = "btnLeft"
-        Me.btnLeft.Size = New System.Drawing.Size(80, 20)
+        Me.btnLeft.Size = New System.Drawing.Size(80, 24)
         Me.btnLeft.Text = "Left"
         '
         'btnRight
@@ -356,7 +356,7 @@ Partial Class frmGame
         Me.btnRight.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnRight.Location = New System.Drawing.Point(560, 456)
         Me.btnRight.Name = "btnRight"
-        Me.btnRight.Size = New System.Drawing.Size(80, 20)
+        Me.btnRight.Size = New System.Drawing.Size(80, 24)
         Me.btnRight.Text = "Right"
         '
         'btnBack
@@ -364,7 +364,7 @@ Partial Class frmGame
         Me.btnBack.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnBack.Location = New System.Drawing.Point(472, 480)
         Me.btnBack.Name = "btnBack"
-        Me.btnBack.Size = New System.Drawing.Size(80, 20)
+        Me.btnBack.Size = New System.Drawing.Size(80, 24)
         Me.btnBack.Text = "Back"
         '
         'btnInfo
@@ -761,9 +761,9 @@ Partial Class frmGame
         'btnHideMapInfo
         '
         Me.btnHideMapInfo.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnHideMapInfo.Location = New System.Drawing.Point(736, 512)
+        Me.btnHideMapInfo.Location = New System.Drawing.Point(736, 504)
         Me.btnHideMapInfo.Name = "btnHideMapInfo"
-        Me.btnHideMapInfo.Size = New System.Drawing.Size(24, 16)
+        Me.btnHideMapInfo.Size = New System.Drawing.Size(24, 24)
         Me.btnHideMapInfo.Text = "x"
         Me.btnHideMapInfo.Visible = False
         '
@@ -842,15 +842,15 @@ Partial Class frmGame
         'btnHideMap
         '
         Me.btnHideMap.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnHideMap.Location = New System.Drawing.Point(720, 224)
+        Me.btnHideMap.Location = New System.Drawing.Point(704, 224)
         Me.btnHideMap.Name = "btnHideMap"
-        Me.btnHideMap.Size = New System.Drawing.Size(24, 16)
+        Me.btnHideMap.Size = New System.Drawing.Size(24, 24)
         Me.btnHideMap.Text = "x"
         Me.btnHideMap.Visible = False
         '
         'picMap
         '
-        Me.picMap.Location = New System.Drawing.Point(528, 240)
+        Me.picMap.Location = New System.Drawing.Point(512, 240)
         Me.picMap.Name = "picMap"
         Me.picMap.Size = New System.Drawing.Size(216, 160)
         Me.picMap.BackColor = System.Drawing.Color.DimGray
@@ -858,7 +858,7 @@ Partial Class frmGame
         '
         'picC1
         '
-        Me.picC1.Location = New System.Drawing.Point(520, 216)
+        Me.picC1.Location = New System.Drawing.Point(504, 216)
         Me.picC1.Name = "picC1"
         Me.picC1.Size = New System.Drawing.Size(8, 8)
         Me.picC1.BackColor = System.Drawing.Color.Gainsboro
@@ -866,7 +866,7 @@ Partial Class frmGame
         '
         'picMapTop
         '
-        Me.picMapTop.Location = New System.Drawing.Point(528, 216)
+        Me.picMapTop.Location = New System.Drawing.Point(512, 216)
         Me.picMapTop.Name = "picMapTop"
         Me.picMapTop.Size = New System.Drawing.Size(216, 8)
         Me.picMapTop.BackColor = System.Drawing.Color.Gainsboro
@@ -874,7 +874,7 @@ Partial Class frmGame
         '
         'picC2
         '
-        Me.picC2.Location = New System.Drawing.Point(744, 216)
+        Me.picC2.Location = New System.Drawing.Point(728, 216)
         Me.picC2.Name = "picC2"
         Me.picC2.Size = New System.Drawing.Size(8, 8)
         Me.picC2.BackColor = System.Drawing.Color.Gainsboro
@@ -882,7 +882,7 @@ Partial Class frmGame
         '
         'picMapL
         '
-        Me.picMapL.Location = New System.Drawing.Point(520, 224)
+        Me.picMapL.Location = New System.Drawing.Point(504, 224)
         Me.picMapL.Name = "picMapL"
         Me.picMapL.Size = New System.Drawing.Size(8, 176)
         Me.picMapL.BackColor = System.Drawing.Color.Gainsboro
@@ -890,7 +890,7 @@ Partial Class frmGame
         '
         'picMapR
         '
-        Me.picMapR.Location = New System.Drawing.Point(744, 224)
+        Me.picMapR.Location = New System.Drawing.Point(728, 224)
         Me.picMapR.Name = "picMapR"
         Me.picMapR.Size = New System.Drawing.Size(8, 176)
         Me.picMapR.BackColor = System.Drawing.Color.Gainsboro
@@ -898,7 +898,7 @@ Partial Class frmGame
         '
         'picC3
         '
-        Me.picC3.Location = New System.Drawing.Point(520, 208)
+        Me.picC3.Location = New System.Drawing.Point(504, 208)
         Me.picC3.Name = "picC3"
         Me.picC3.Size = New System.Drawing.Size(232, 8)
         Me.picC3.BackColor = System.Drawing.Color.Gainsboro
@@ -909,7 +909,7 @@ Partial Class frmGame
         Me.btnHideInfo.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnHideInfo.Location = New System.Drawing.Point(736, 232)
         Me.btnHideInfo.Name = "btnHideInfo"
-        Me.btnHideInfo.Size = New System.Drawing.Size(24, 16)
+        Me.btnHideInfo.Size = New System.Drawing.Size(24, 24)
         Me.btnHideInfo.Text = "x"
         Me.btnHideInfo.Visible = False
         '
@@ -917,14 +917,14 @@ Partial Class frmGame
         '
         Me.lblInfoTitle.Location = New System.Drawing.Point(272, 248)
         Me.lblInfoTitle.Name = "lblInfoTitle"
-        Me.lblInfoTitle.Size = New System.Drawing.Size(240, 24)
+        Me.lblInfoTitle.Size = New System.Drawing.Size(224, 24)
         Me.lblInfoTitle.Visible = False
         '
         'lblInfo
         '
         Me.lblInfo.Location = New System.Drawing.Point(272, 280)
         Me.lblInfo.Name = "lblInfo"
-        Me.lblInfo.Size = New System.Drawing.Size(240, 160)
+        Me.lblInfo.Size = New System.Drawing.Size(224, 160)
         Me.lblInfo.Visible = False
         '
         'picInfoCornerL
@@ -979,9 +979,9 @@ Partial Class frmGame
         '
         Me.BackColor = System.Drawing.Color.Black
         Me.ClientSize = New System.Drawing.Size(1024, 768)
+        Me.Controls.Add(Me.txtCommand)
         Me.Controls.Add(Me.btnShow)
         Me.Controls.Add(Me.btnMinimize)
-        Me.Controls.Add(Me.txtCommand)
         Me.Controls.Add(Me.btnSend)
         Me.Controls.Add(Me.btnContinue)
         Me.Controls.Add(Me.btnUp)
