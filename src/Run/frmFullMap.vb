@@ -1,10 +1,9 @@
 Namespace Run
+''' <summary>
+''' The full map. Its art is missing, so it shows frmMap's blank placeholder and closes as frmMap
+''' does.
+''' </summary>
 Public Class frmFullMap
-    ''' <summary>
-    ''' Callers keep this one form and Show it again, so closing only hides it.
-    ''' </summary>
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Me.Hide()
-    End Sub
+    Inherits frmMap
 End Class
 End Namespace

@@ -36,7 +36,7 @@ Public MustInherit Class Ui
     End Sub
 
     Protected Shared Function Open(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().Single()
+        Return Application.OpenForms.OfType(Of T)().Single(Function(f) f.GetType() Is GetType(T))
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
