@@ -530,6 +530,7 @@ Partial Class frmGame
         '
         'Label1
         '
+        ' Black behind the band's controls: the raised map-info group and its visited tiles sit behind it.
         Me.Label1.Location = New System.Drawing.Point(0, 232)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(1024, 304)
