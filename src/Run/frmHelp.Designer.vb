@@ -19,9 +19,9 @@ Partial Class frmHelp
         'btnClose
         '
         Me.btnClose.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnClose.Location = New System.Drawing.Point(488, 8)
+        Me.btnClose.Location = New System.Drawing.Point(480, 8)
         Me.btnClose.Name = "btnClose"
-        Me.btnClose.Size = New System.Drawing.Size(16, 16)
+        Me.btnClose.Size = New System.Drawing.Size(24, 24)
         Me.btnClose.Text = "x"
         '
         'lblHelp
