@@ -45,7 +45,7 @@ Partial Public Class frmGame
             picInfoCornerR.Top -= 16
             picInfoTop.Top -= 16
 
-        Loop Until picInfoTop.Top = Me.Top
+        Loop Until picInfoTop.Top = 0
         Do
             picInfoSideL.Top -= 16
             picInfoSideR.Top -= 16
@@ -76,7 +76,7 @@ Partial Public Class frmGame
             lblInfo.Text = "This is the Sword of Elkcip. This sword is so powerful that with just one swing, any foe will be defeated."
         End If
         ' Selecting the map also raises the map panel inside the info panel, using the same
-        ' three-stage slide.
+        ' three-stage slide. A map panel still up from an earlier Info stays where it is.
         If Mapselected = True Then
             lblInfoTitle.Text = "Map - 6510"
             lblInfo.Text = "This map shows the location of the rooms in this game. Unfortunately, this map does not show how to get to the rooms, therefore you still must find out how to get to the rooms but now you know where they are. The map can be used by typing '\map'."
@@ -88,19 +88,19 @@ Partial Public Class frmGame
             picC2.Visible = True
             picC3.Visible = True
             btnHideMap.Visible = True
-            Do
+            Do Until picMapTop.Top = 24
                 picMapTop.Top -= 16
                 picC1.Top -= 16
                 picC2.Top -= 16
-            Loop Until picMapTop.Top = 24
-            Do
+            Loop
+            Do Until picMapL.Top = 32
                 picMapL.Top -= 16
                 picMapR.Top -= 16
                 btnHideMap.Top -= 16
-            Loop Until picMapL.Top = 32
-            Do
+            Loop
+            Do Until picMap.Top = 48
                 picMap.Top -= 16
-            Loop Until picMap.Top = 48
+            Loop
 
         End If
         If Warpselected = True Then
@@ -156,7 +156,7 @@ Partial Public Class frmGame
         frmControls.BringToFront()
 
         Do
-            frmControls.Top -= 8
+            frmControls.Top = Math.Max(frmControls.Top - 8, Screen.PrimaryScreen.Bounds.Top)
         Loop Until frmControls.Top = Screen.PrimaryScreen.Bounds.Top
     End Sub
 
@@ -263,7 +263,7 @@ Partial Public Class frmGame
     ''' </summary>
     Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Do
-            Me.Left += 8
+            Me.Left = Math.Min(Me.Left + 8, Screen.PrimaryScreen.Bounds.Right)
         Loop Until Me.Left = Screen.PrimaryScreen.Bounds.Right
         ' Sets lblStatus to "0" and then hides the form instead of closing it, so the form object
         ' and its state remain.

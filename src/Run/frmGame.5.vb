@@ -8,12 +8,12 @@ Partial Public Class frmGame
 
     ''' <summary>
     ''' Slides the window right in 8-pixel steps until only a 248-pixel strip stays on the primary
-    ''' screen. The loop stops only on an exact match, so the starting distance must be a multiple
-    ''' of 8. For example, on a 1024-wide screen, Left goes from 0 to 776 in 97 steps.
+    ''' screen. The last step stops at that point, so the loop ends from any start. For example, on
+    ''' a 1024-wide screen, Left goes from 0 to 776 in 97 steps.
     ''' </summary>
     Private Sub btnMinimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinimize.Click
         Do
-            Me.Left += 8
+            Me.Left = Math.Min(Me.Left + 8, Screen.PrimaryScreen.Bounds.Right - 248)
         Loop Until Me.Left = (Screen.PrimaryScreen.Bounds.Right - 248)
         btnMinimize.Visible = False
         With btnShow
@@ -24,12 +24,12 @@ Partial Public Class frmGame
     End Sub
 
     ''' <summary>
-    ''' Slides the window back to the primary screen's left edge, 8 pixels at a time. Left must
-    ''' already be a multiple of 8 away from that edge, or the exact-match exit is never reached.
+    ''' Slides the window back to the primary screen's left edge, 8 pixels at a time. The last step
+    ''' stops at that edge, so the loop ends from wherever the window was left.
     ''' </summary>
     Private Sub btnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click
         Do
-            Me.Left -= 8
+            Me.Left = Math.Max(Me.Left - 8, Screen.PrimaryScreen.Bounds.Left)
         Loop Until Me.Left = Screen.PrimaryScreen.Bounds.Left
         btnShow.Visible = False
         With btnMinimize

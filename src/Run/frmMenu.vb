@@ -119,10 +119,9 @@ Public Class frmMenu
     Private Sub btnControls_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnControls.Click
         frmControls.Show()
         frmControls.BringToFront()
-        ' This ends only when Top equals the screen top exactly, so frmControls must start a
-        ' multiple of 8 below it.
+        ' The last step stops at the screen top, so this ends from any start below it.
         Do
-            frmControls.Top = frmControls.Top - 8
+            frmControls.Top = Math.Max(frmControls.Top - 8, Screen.PrimaryScreen.Bounds.Top)
         Loop Until frmControls.Top = Screen.PrimaryScreen.Bounds.Top
     End Sub
     Private Sub btnStroy_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStory.MouseEnter
@@ -236,10 +235,9 @@ Public Class frmMenu
         frmAbout.BringToFront()
         frmAbout.picTopBorder.Visible = False
         frmAbout.picBottomBorder.Visible = False
-        ' frmAbout must start a multiple of 8 above the screen top. Its borders stay hidden while
-        ' it slides in.
+        ' The last step stops at the screen top. frmAbout's borders stay hidden while it slides in.
         Do
-            frmAbout.Top = frmAbout.Top + 8
+            frmAbout.Top = Math.Min(frmAbout.Top + 8, Screen.PrimaryScreen.Bounds.Top)
         Loop Until frmAbout.Top = Screen.PrimaryScreen.Bounds.Top
         frmAbout.picTopBorder.Visible = True
         frmAbout.picBottomBorder.Visible = True
@@ -248,8 +246,7 @@ Public Class frmMenu
         Me.Close()
     End Sub
     Private Sub btnMinimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinimize.Click
-        ' From Left 0 on a 1024-wide screen this stops at 776. That is a multiple of 8, which
-        ' btnShow_Click needs to step back exactly to 0.
+        ' From Left 0 on a 1024-wide screen this stops at 776.
         Do
             Me.Left = Me.Left + 8
         Loop Until Me.Left >= Screen.PrimaryScreen.Bounds.Right - 248
@@ -262,9 +259,9 @@ Public Class frmMenu
         Me.TopMost = True
     End Sub
     Private Sub btnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click
-        ' This stops only on exact equality, so Left must be a multiple of 8 from the left edge.
+        ' The last step stops at the left edge, so this ends from any start, such as Timer2's.
         Do
-            Me.Left = Me.Left - 8
+            Me.Left = Math.Max(Me.Left - 8, Screen.PrimaryScreen.Bounds.Left)
         Loop Until Me.Left = Screen.PrimaryScreen.Bounds.Left
         btnShow.Visible = False
         With btnMinimize
@@ -285,7 +282,7 @@ Public Class frmMenu
         ' only once it reads "0". Timer1 polls at the default 100 ms.
         If frmGame.lblStatus.Text = "0" Then
             Do
-                Me.Left = Me.Left - 8
+                Me.Left = Math.Max(Me.Left - 8, Screen.PrimaryScreen.Bounds.Left)
             Loop Until Me.Left = Screen.PrimaryScreen.Bounds.Left
             Timer1.Enabled = False
         End If

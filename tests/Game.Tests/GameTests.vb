@@ -117,6 +117,8 @@ Public Class GameTests
 
     <Fact>
     Public Sub InfoShowsTheSelectedItemAndTheMap()
+        ' Anywhere on screen, the panel still rises to the form's top.
+        Game.Top = 8
         Send(".orb", ".map")
         Click(Game.lblOrb)
         Assert.Equal(Color.Red, Game.lblOrb.ForeColor)
@@ -130,6 +132,9 @@ Public Class GameTests
         Game.btnInfo.PerformClick()
         Assert.Equal("Map - 6510", Game.lblInfoTitle.Text)
         Assert.True(Game.picMap.Visible)
+        Assert.Equal({24, 32, 48}, {Game.picMapTop.Top, Game.picMapL.Top, Game.picMap.Top})
+        Game.btnHideInfo.PerformClick()
+        Game.btnInfo.PerformClick()
         Assert.Equal({24, 32, 48}, {Game.picMapTop.Top, Game.picMapL.Top, Game.picMap.Top})
         Game.btnHideMap.PerformClick()
         Assert.False(Game.picMap.Visible)
@@ -158,13 +163,17 @@ Public Class GameTests
         Game.btnHelp.PerformClick()
         Assert.True(Open(Of frmHelp)().Visible)
         Game.btnControls.PerformClick()
+        Game.btnControls.PerformClick()
         Assert.Equal(0, Open(Of frmControls)().Top)
     End Sub
 
     <Fact>
     Public Sub MinimizeAndShow()
+        ' Moved off the 8-pixel steps, as a dragged window is.
+        Game.Left = 5
         Game.btnMinimize.PerformClick()
         Assert.Equal(Screen.PrimaryScreen.Bounds.Right - 248, Game.Left)
+        Game.Left += 3
         Game.btnShow.PerformClick()
         Assert.Equal(0, Game.Left)
         Assert.True(Game.btnMinimize.Visible)

@@ -24,14 +24,24 @@ Public Class MenuTests
     Public Sub GameExitBringsTheMenuBack()
         Dim menu = StartMenu()
         menu.btnBegin.PerformClick()
-        Open(Of frmGame)().btnExit.PerformClick()
+        Pump(300)
+        ' Timer2 holds the menu at Right - 233, which is no multiple of 8 from either edge.
+        Assert.Equal(Screen.PrimaryScreen.Bounds.Right - 233, menu.Left)
+        Dim game = Open(Of frmGame)()
+        ' Moved off the 8-pixel steps, as a dragged window is.
+        game.Left = 5
+        game.btnExit.PerformClick()
+        Assert.Equal(Screen.PrimaryScreen.Bounds.Right, game.Left)
         Pump(500)
         Assert.Equal(0, menu.Left)
     End Sub
 
     <Fact>
     Public Sub ControlsSlideUp()
-        StartMenu().btnControls.PerformClick()
+        Dim menu = StartMenu()
+        menu.btnControls.PerformClick()
+        Assert.Equal(0, Open(Of frmControls)().Top)
+        menu.btnControls.PerformClick()
         Assert.Equal(0, Open(Of frmControls)().Top)
     End Sub
 
@@ -42,6 +52,8 @@ Public Class MenuTests
         Dim about = Open(Of frmAbout)()
         Assert.Equal(0, about.Top)
         Assert.True(about.picTopBorder.Visible)
+        menu.btnAbout.PerformClick()
+        Assert.Equal(0, about.Top)
         about.btnClose.PerformClick()
         Assert.False(about.Visible)
         menu.btnAbout.PerformClick()
