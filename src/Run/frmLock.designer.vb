@@ -89,6 +89,7 @@ Partial Class frmLock
         Me.grpPass2.TabIndex = 47
         Me.grpPass2.TabStop = False
         Me.grpPass2.Text = "Password"
+        Me.grpPass2.Visible = False
         '
         'btnOK2
         '

@@ -5,6 +5,8 @@ Public Class LockTests
     Public Sub UnlocksOnlyWithTheSamePassword()
         Dim lock As New frmLock
         lock.Show()
+        lock.btnOK2.PerformClick()
+        Assert.True(lock.Visible)
         lock.btnOK.PerformClick()
         Assert.Equal({"Password"}, Boxes)
         Assert.True(lock.grpPass.Visible)
