@@ -322,6 +322,7 @@ Partial Public Class frmGame
         lblWarp.Visible = False
         lblPickle.Visible = False
         lblBanana.Visible = False
+        btnMap.Visible = False
 
         haspassedblock1 = False
         haspassedblock2 = False

@@ -108,7 +108,7 @@ Partial Public Class frmGame
     Private Sub btnLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoad.Click
         If IO.File.Exists("progress.txt") Then
             ' The reader opens the same relative path that btnSave_Click writes.
-            Dim Restore As New IO.StreamReader("progress.txt")
+            Using Restore As New IO.StreamReader("progress.txt")
             ' WriteLine on a Boolean writes "True" or "False", and CBool turns that text back into
             ' the value. These reads must keep the save order exactly.
             hasfinished = CBool(Restore.ReadLine())
@@ -138,7 +138,7 @@ Partial Public Class frmGame
             inroom = Restore.ReadLine()
             lblGame.Text = Restore.ReadLine()
             lblItems.Text = Restore.ReadLine()
-            Restore.Close()
+            End Using
         End If
 
         'Load Command'

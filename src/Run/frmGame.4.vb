@@ -752,6 +752,7 @@ Partial Public Class frmGame
                 lblWarp.Visible = False
                 lblPickle.Visible = False
                 lblBanana.Visible = False
+                btnMap.Visible = False
                 inroom = 0
                 lblGame.Text = Message0
                 lblItems.Text = "Items: None"
