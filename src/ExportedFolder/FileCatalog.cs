@@ -101,8 +101,7 @@ namespace ExportedFolder
                             object val = GetNodeText(fileChildNode);
 
                             // Only values of at least 8 characters are treated as dates; shorter
-                            // text under a "_date" name stays a string, so assigning it to a
-                            // DateTime column throws.
+                            // text under a "_date" name stays a string and is checked below.
                             if (name.Contains("_date") && val.ToString().Length >= 8)
                             {
                                 // The literal "nulldate" maps to DateTime.MinValue so the typed
@@ -122,7 +121,7 @@ namespace ExportedFolder
                                     {
                                         // An out-of-range part such as month 13 makes the
                                         // constructor throw; the exception is swallowed and the
-                                        // raw string is kept as the value.
+                                        // raw string is kept, to be checked below.
                                         try
                                         {
                                             DateTime d = new DateTime(intYear, intMonth, intDay);
@@ -133,6 +132,11 @@ namespace ExportedFolder
                                 }
                             }
                             
+                            // A "_date" value still held as text that is no date at all leaves the
+                            // cell empty instead of failing the whole catalog.
+                            if (name.Contains("_date") && val is string text && !DateTime.TryParse(text, out _))
+                                val = DBNull.Value;
+
                             catalogFile.DctmFields.Add(new DctmField() { Name = name, Value = val });
                             dr[name] = val;
                         }

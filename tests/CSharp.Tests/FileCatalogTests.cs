@@ -82,9 +82,11 @@ namespace CSharp.Tests
         [Theory]
         [InlineData("20231301")]
         [InlineData("2023")]
-        public void ImpossibleOrShortDateThrows(string value)
+        public void ImpossibleOrShortDateLeavesTheCellEmpty(string value)
         {
-            Assert.Throws<ArgumentException>(() => Load(Header("a_date") + "<file><a_date>" + value + "</a_date></file>"));
+            FileCatalog c = Load(Header("a_date") + "<file><a_date>" + value + "</a_date></file>");
+
+            Assert.Equal(new object[] { DBNull.Value }, c.DataFiles.Rows[0].ItemArray);
         }
     }
 }
