@@ -7,7 +7,7 @@ namespace DownInFront
     [HarmonyPatch(typeof(Dam_PlayerDamageLimb), nameof(Dam_PlayerDamageLimb.BulletDamage))]
     internal static class Patch_DownInFront
     {
-        public static bool Prefix(PlayerAgent __instance)
+        public static bool Prefix(Dam_PlayerDamageLimb __instance)
         {
             bool flag = Input.GetKey(KeyCode.LeftControl);
             if (flag)

@@ -1,7 +1,6 @@
 // Stand-in for the game's Player.PlayerAgent and Dam_PlayerDamageLimb: a limb of a player whose
-// BulletDamage takes the damage off its health. The limb is a PlayerAgent here, since the
-// plug-in's patch on BulletDamage takes the instance as a PlayerAgent. BulletDamage is kept from
-// being inlined so that callers go through Harmony's patch under Mono.
+// BulletDamage takes the damage off its health. BulletDamage is kept from being inlined so that
+// callers go through Harmony's patch under Mono.
 using System.Runtime.CompilerServices;
 
 namespace Player
@@ -11,7 +10,7 @@ namespace Player
     }
 }
 
-public class Dam_PlayerDamageLimb : Player.PlayerAgent
+public class Dam_PlayerDamageLimb
 {
     public float Health = 100f;
 
