@@ -96,10 +96,9 @@ Partial Public Class frmGame
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles VisibleChanged. It keeps picExtraPath's visibility equal to
-    ''' pic7's.
+    ''' Keeps picExtraPath's visibility equal to pic7's.
     ''' </summary>
-    Private Sub pic7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pic7.VisibleChanged
+    Private Sub pic7_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pic7.VisibleChanged
         If pic7.Visible = True Then
             picExtraPath.Visible = True
         ElseIf pic7.Visible = False Then

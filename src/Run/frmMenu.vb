@@ -124,7 +124,7 @@ Public Class frmMenu
             frmControls.Top = Math.Max(frmControls.Top - 8, Screen.PrimaryScreen.Bounds.Top)
         Loop Until frmControls.Top = Screen.PrimaryScreen.Bounds.Top
     End Sub
-    Private Sub btnStroy_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStory.MouseEnter
+    Private Sub btnStory_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStory.MouseEnter
         With btnStory
             .BackColor = Color.White
             .ForeColor = Color.Black
