@@ -9,8 +9,7 @@ namespace DownInFront
     {
         public static bool Prefix(Dam_PlayerDamageLimb __instance)
         {
-            bool flag = Input.GetKey(KeyCode.LeftControl);
-            if (flag)
+            if (Input.GetKey(KeyCode.LeftControl))
             {
                 // Returning false makes Harmony skip BulletDamage entirely while left Control is
                 // held.

@@ -16,6 +16,6 @@ public class Plugin : BasePlugin
         // PatchAll finds the HarmonyPatch classes in this assembly, so Patch_DownInFront applies
         // here.
         m_Harmony.PatchAll();
-        Log.LogInfo($"DownInFront is loaded!");
+        Log.LogInfo("DownInFront is loaded!");
     }
 }
