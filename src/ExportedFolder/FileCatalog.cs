@@ -124,8 +124,7 @@ namespace ExportedFolder
                                         // raw string is kept, to be checked below.
                                         try
                                         {
-                                            DateTime d = new DateTime(intYear, intMonth, intDay);
-                                            val = d.Date;
+                                            val = new DateTime(intYear, intMonth, intDay);
                                         }
                                         catch { }
                                     }
